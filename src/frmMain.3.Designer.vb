@@ -1,0 +1,66 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBlkPompe As System.Windows.Forms.CheckBox
+    Friend WithEvents Check2Circ As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckMono As System.Windows.Forms.CheckBox
+    Friend WithEvents TxtTmax As System.Windows.Forms.TextBox
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents TxtHi As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents TxtAnno As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents CmbDest As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Rbtn2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Rbtn1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TabCald As System.Windows.Forms.TabPage
+    Friend WithEvents btnSolido As System.Windows.Forms.Button
+    Friend WithEvents btnScaricoTermico As System.Windows.Forms.Button
+    Friend WithEvents btnEliminaCaldaia As System.Windows.Forms.Button
+    Friend WithEvents btnAggiungiUguale As System.Windows.Forms.Button
+    Friend WithEvents btnAggCaldaia As System.Windows.Forms.Button
+    Friend WithEvents TxtNota2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents TxtNota1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents ChkFlussostato As System.Windows.Forms.CheckBox
+    Friend WithEvents ChkTerm2 As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents RbtVs3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbtVs2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbtVs1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupTipoVaso As System.Windows.Forms.GroupBox
+    Friend WithEvents RbtV3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RbtV1 As System.Windows.Forms.RadioButton
+    Friend WithEvents TxtBolloCld As System.Windows.Forms.TextBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents CmbTipoCald As System.Windows.Forms.ComboBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents TxtKWResi As System.Windows.Forms.TextBox
+    Friend WithEvents TxtKWfoc As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents TxtMatricola As System.Windows.Forms.TextBox
+    Friend WithEvents TxtCostruttore As System.Windows.Forms.TextBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents CmbComb As System.Windows.Forms.ComboBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents TextBox40 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox41 As System.Windows.Forms.TextBox
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents LblProbl As System.Windows.Forms.Label
+    Friend WithEvents Cnt2 As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Cnt1 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,33 @@
+Friend Class frmTermico
+	
+
+    Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
+        With Caldaia(Ncaldaia)
+            ' Parsed first: empty or non-numeric text throws before any field is written, so the
+            ' boiler keeps its old values and the dialog stays open.
+            .termicokgh = Double.Parse(txTermicoKgH.Text)
+            .termicosist = txTermicoSistReintegro.Text
+            .termicobl = CheckTermicoBlocco.CheckState = System.Windows.Forms.CheckState.Checked
+            ' True means partial top-up; Totale stores False.
+            .termicotipor = Option1.Checked
+        End With
+        Me.Close()
+    End Sub
+
+    Private Sub frmTermico_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        With Caldaia(ncaldaia)
+            txtermicokgh.Text = .termicokgh
+            txtermicosistreintegro.Text = .termicosist
+            If .termicotipor Then
+                option1.Checked = True
+            Else
+                option2.Checked = True
+            End If
+            If .termicobl Then
+                checktermicoblocco.CheckState = System.Windows.Forms.CheckState.Checked
+            Else
+                checktermicoblocco.CheckState = System.Windows.Forms.CheckState.Unchecked
+            End If
+        End With
+    End Sub
+End Class
