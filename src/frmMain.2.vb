@@ -180,13 +180,14 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub frmMain_Load(sender As System.Object, e As EventArgs)
+    Private Sub frmMain_Load(sender As System.Object, e As EventArgs) Handles MyBase.Load
 
         Application.EnableVisualStyles()
         AddCheckNumerico(Me)
         AddCheckNumerico(frmTermico)
         Call LeggiSedi()
         Call LeggiINI()
+        helpfile = Application.StartupPath & "\InaTerm.htm"
 
         ' Only the first argument is used. It is loaded only if the file exists and Leggi
         ' succeeds; otherwise nomelav stays empty and the start dialog below is shown.
@@ -236,7 +237,7 @@ Partial Public Class frmMain
         DisCirc = True
     End Sub
 
-    Private Sub frmMain_FormClosing(sender As System.Object, e As FormClosingEventArgs)
+    Private Sub frmMain_FormClosing(sender As System.Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Call ScriviIni()
     End Sub
 

@@ -468,7 +468,8 @@ Module mdStampa
                 End Select
                 ' The orifice diameter comes from the main form's combo box, not from the boiler
                 ' record, so every boiler page shows the same value.
-                nPdfInt(19, 20, frmMain.CmbDnVsic.SelectedItem)
+                ' In parentheses, so the ByRef parameter does not write the number back into the combo.
+                nPdfInt(19, 20, (frmMain.CmbDnVsic.SelectedItem))
 
                 nPdfReal(19, 19.5, pValvSic)
                 nPdfInt(19, 19, SicSovraPrex)
@@ -1913,7 +1914,7 @@ Module mdStampa
         '--------------------------condivide--------------------
         h3 = (hi + hi3) / 10
         p1 = h3 + 1
-        p2 = pValvSicNdx * (1 + SicSovraPrex / 100) + 1
+        p2 = pValvSic * (1 + SicSovraPrex / 100) + 1
         vt = 0
         a1 = 0
         potenza = 0
