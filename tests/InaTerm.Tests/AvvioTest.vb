@@ -1,0 +1,34 @@
+Imports InaTerm
+
+Public Class AvvioTest
+
+    <Fact>
+    Public Sub J1_AvvioSenzaIniMostraAvvisoEDialogoPoiNuovoChiuso()
+        Avvia()
+        Assert.Equal({"File INI mancante, verrà ricreato", "frmApCh"}, Messaggi)
+        With Principale
+            Assert.Equal(10, .cmbSedi.Items.Count)
+            Assert.Equal("Milano (MI)", .cmbSedi.Items(0))
+            Assert.True(chiuso)
+            Assert.EndsWith("NuovoChiuso.idn", nomelav)
+            Assert.Equal("90", .TxtTmax.Text)
+            Assert.Equal("3", .CmbPrexV.SelectedItem)
+            Assert.Equal(0, nCaldTot)
+            Assert.Equal("Caldaie (1)", .Tab.TabPages(2).Text)
+            Assert.Equal("Nessun problema", .LblProbl.Text)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub J18_InfoMostraLaVersione()
+        Avvia()
+        Dim versione As String = Nothing
+        Rispondi(Sub() Principale.InfoToolStripMenuItem.PerformClick(),
+                 Sub(f)
+                     versione = CType(f, AboutBox1).lblVersione.Text
+                     f.Close()
+                 End Sub)
+        Assert.Equal("Versione " & GetType(frmMain).Assembly.GetName.Version.ToString, versione)
+    End Sub
+
+End Class
