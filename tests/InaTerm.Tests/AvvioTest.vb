@@ -31,4 +31,12 @@ Public Class AvvioTest
         Assert.Equal("Versione " & GetType(frmMain).Assembly.GetName.Version.ToString, versione)
     End Sub
 
+    <Fact>
+    Public Sub J19_LaGuidaEAccantoAllEseguibile()
+        Avvia()
+        Dim guida As String = CStr(GetType(frmMain).GetField("helpfile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Principale))
+        Assert.True(File.Exists(guida))
+        Principale.HelpMenu.PerformClick()
+    End Sub
+
 End Class

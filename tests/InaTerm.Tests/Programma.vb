@@ -32,16 +32,24 @@ Friend Module Programma
     ''' principale nuova, scegliendo CHIUSO.
     ''' </summary>
     Public Sub Avvia()
+        ' Il form di un test precedente resta nascosto: chiuderlo ne svuoterebbe le combo, e i
+        ' loro gestori scatterebbero come se l'utente avesse scelto.
+        With Global.InaTerm.My.MyProject.Forms
+            If .m_frmMain IsNot Nothing Then .m_frmMain.Hide()
+            .m_frmMain = Nothing
+        End With
         For Each nome As String In {"SediInail.csv", "intest.rtf", "InaTerm.htm"}
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nome), Path.Combine(Application.StartupPath, nome), True)
         Next
         File.Delete(Path.Combine(Application.StartupPath, "Inaterm.ini"))
         Cartella = Path.Combine(Path.GetTempPath(), "inaterm-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Cartella)
-        Global.InaTerm.My.MyProject.Forms.frmMain = Nothing
         ' Come all'avvio di un processo nuovo, così i gestori non scattano mentre il form si crea.
         DisCirc = False
         Ncaldaia = -1
+        nomelav = ""
+        dfDirectory = ""
+        Ultimi4File.Clear()
         Rispondi(Sub() Principale.Show())
     End Sub
 
