@@ -2,10 +2,6 @@ Imports InaTerm
 
 Public Class FileTest
 
-    Private Shared Sub SalvaCome(file As String)
-        Rispondi(Sub() Principale.mnuSaveAs.PerformClick(), ScegliFile(file))
-    End Sub
-
     <Fact>
     Public Sub J2_NuovoApertoRiportaIValoriIniziali()
         Avvia()

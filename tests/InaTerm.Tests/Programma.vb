@@ -98,6 +98,13 @@ Friend Module Programma
     End Function
 
     ''' <summary>
+    ''' File > Salva con nome.
+    ''' </summary>
+    Public Sub SalvaCome(file As String)
+        Rispondi(Sub() Principale.mnuSaveAs.PerformClick(), ScegliFile(file))
+    End Sub
+
+    ''' <summary>
     ''' Scrive il testo nel campo e ne esce, come fa l'utente passando al campo seguente.
     ''' </summary>
     Public Sub Scrivi(campo As Control, testo As String)
