@@ -403,6 +403,8 @@ Partial Public Class frmMain
         nCaldTot += 1
         ReDim Preserve Caldaia(nCaldTot)
         Caldaia(nCaldTot) = Caldaia(Ncaldaia)
+        ' The structure copy shares the bsld array, so the copy gets its own.
+        Caldaia(nCaldTot).bsld = Caldaia(Ncaldaia).bsld.Clone()
         DisCaldaia(nCaldTot)
     End Sub
 

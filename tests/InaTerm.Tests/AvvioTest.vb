@@ -17,6 +17,12 @@ Public Class AvvioTest
             Assert.Equal("Caldaie (1)", .Tab.TabPages(2).Text)
             Assert.Equal("Nessun problema", .LblProbl.Text)
         End With
+
+        Dim recente As String = Percorso("recente.idn")
+        Avvia("File di configurazione per INATERM" & vbLf & "Pisa" & vbLf & recente & vbLf)
+        Assert.Equal({"frmApCh"}, Messaggi)
+        Assert.Equal("Pisa", Citta)
+        Assert.Equal(recente, Principale.FileMenu.DropDownItems(11).Tag)
     End Sub
 
     <Fact>

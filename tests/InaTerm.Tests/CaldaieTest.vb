@@ -30,6 +30,9 @@ Public Class CaldaieTest
             Assert.Equal(2, nCaldTot)
             Assert.Equal("3", .lblNcald.Text)
             Assert.Equal("Beta", Caldaia(2).Costr)
+            ' La copia ha i suoi flag: cambiarli non tocca la caldaia da cui è copiata.
+            Caldaia(2).bsld(5) = True
+            Assert.False(Caldaia(1).bsld(5))
             .CmbCondividi.SelectedIndex = 1
             Assert.Equal(1, Caldaia(2).condividi)
 

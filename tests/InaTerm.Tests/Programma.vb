@@ -28,10 +28,10 @@ Friend Module Programma
     End Property
 
     ''' <summary>
-    ''' Mette i file di dati accanto all'eseguibile, toglie Inaterm.ini e apre una finestra
-    ''' principale nuova, scegliendo CHIUSO.
+    ''' Mette i file di dati accanto all'eseguibile, scrive Inaterm.ini (o lo toglie, senza ini) e
+    ''' apre una finestra principale nuova, scegliendo CHIUSO.
     ''' </summary>
-    Public Sub Avvia()
+    Public Sub Avvia(Optional ini As String = Nothing)
         ' Il form di un test precedente resta nascosto: chiuderlo ne svuoterebbe le combo, e i
         ' loro gestori scatterebbero come se l'utente avesse scelto.
         With Global.InaTerm.My.MyProject.Forms
@@ -42,6 +42,7 @@ Friend Module Programma
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nome), Path.Combine(Application.StartupPath, nome), True)
         Next
         File.Delete(Path.Combine(Application.StartupPath, "Inaterm.ini"))
+        If ini IsNot Nothing Then File.WriteAllText(Path.Combine(Application.StartupPath, "Inaterm.ini"), ini)
         Cartella = Path.Combine(Path.GetTempPath(), "inaterm-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(Cartella)
         ' Come all'avvio di un processo nuovo, così i gestori non scattano mentre il form si crea.
@@ -49,6 +50,7 @@ Friend Module Programma
         Ncaldaia = -1
         nomelav = ""
         dfDirectory = ""
+        Citta = Nothing
         Ultimi4File.Clear()
         Rispondi(Sub() Principale.Show())
     End Sub
