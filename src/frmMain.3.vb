@@ -284,7 +284,7 @@ Partial Public Class frmMain
             lblMemoCirc.Visible = True
         End If
         DisCaldaia(0)
-        Tab.TabPages(0).Show()
+        Tab.SelectedIndex = 0
         Controlla()
     End Sub
 

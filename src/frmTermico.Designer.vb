@@ -90,6 +90,7 @@ Partial Class frmTermico
 		Me.txTermicoKgH.RightToLeft = System.Windows.Forms.RightToLeft.No
 		Me.txTermicoKgH.Size = New System.Drawing.Size(49, 20)
 		Me.txTermicoKgH.TabIndex = 2
+		Me.txTermicoKgH.Tag = "DEC"
 		Me.txTermicoKgH.Text = "Text1"
 		Me.ToolTip1.SetToolTip(Me.txTermicoKgH, "Sommatoria di tutte le valvole")
 		Me.CheckTermicoBlocco.BackColor = System.Drawing.SystemColors.Control

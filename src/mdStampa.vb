@@ -1690,10 +1690,10 @@ Module mdStampa
     Private Sub TermicoRel(ByRef j As Short)
         With Caldaia(j)
             rel &= "\pard\qj\li142\fi-142\tqr\tx8640\tx8782 "
-            ' termicotipor True means "totale". This appends to rel, so it belongs only inside
+            ' termicotipor True means "parziale". This appends to rel, so it belongs only inside
             ' Relazione.
             rel &= "È installata una valvola di scarico termico con reintegro di tipo "
-            If .termicotipor Then rel &= "totale." Else rel &= "parziale."
+            If .termicotipor Then rel &= "parziale." Else rel &= "totale."
             rel &= " Il reintegro avviene per mezzo di " & .termicosist & "\par "
             rel &= "- portata di scarico\tab " & .termicokgh.ToString("####0.0") & "\tab kg/h\par "
             If .numVsic > 1 Then

@@ -58,7 +58,11 @@ Public Class CaldaieTest
             Rispondi(Sub() .btnScaricoTermico.PerformClick(),
                      Sub(f)
                          Dim t As frmTermico = CType(f, frmTermico)
-                         t.txTermicoKgH.Text = "150,5"
+                         ' Digitato come l'utente: il filtro DEC cambia il punto in virgola.
+                         t.txTermicoKgH.Text = ""
+                         For Each tasto As Char In "350.5"
+                             t.txTermicoKgH.Text &= Digita(t.txTermicoKgH, tasto)
+                         Next
                          t.txTermicoSistReintegro.Text = "rete idrica"
                          t.Option1.Checked = True
                          t.CheckTermicoBlocco.Checked = True
@@ -66,7 +70,7 @@ Public Class CaldaieTest
                      End Sub)
         End With
         With Caldaia(0)
-            Assert.Equal(150.5F, .termicokgh)
+            Assert.Equal(350.5F, .termicokgh)
             Assert.Equal("rete idrica", .termicosist)
             Assert.True(.termicotipor)
             Assert.True(.termicobl)

@@ -32,8 +32,10 @@ Public Class FileTest
             .Impianto_Citta.Text = "Pisa"
             SalvaCome(file)
             .mnuNuovoC.PerformClick()
+            .Tab.SelectedTab = .TabCald
             Rispondi(Sub() .mnuApri.PerformClick(), ScegliFile(file))
             Assert.Equal("Pisa", .Impianto_Citta.Text)
+            Assert.Equal(0, .Tab.SelectedIndex)
             Assert.Equal("INAIL - " & file, .Text)
             Assert.Equal({file}, Ultimi4File)
             Assert.Equal(file, .FileMenu.DropDownItems(11).Tag)

@@ -56,9 +56,18 @@ Public Class StampaTest
     <Fact>
     Public Sub J15_RelazioneVasoSingoloCondivisoEAperto()
         Avvia()
+        Principale.Tab.SelectedTab = Principale.TabCald
+        Rispondi(Sub() Principale.btnScaricoTermico.PerformClick(),
+                 Sub(f)
+                     Dim t As frmTermico = CType(f, frmTermico)
+                     t.txTermicoKgH.Text = "150"
+                     t.Option1.Checked = True
+                     t.btnOK.PerformClick()
+                 End Sub)
         SalvaCome(Percorso("singolo.idn"))
         Rispondi(Sub() Principale.mnuRelazione.PerformClick())
         Dim testo As String = Leggi("singolo_Relazione.rtf")
+        Assert.Contains("reintegro di tipo parziale.", testo)
         Assert.StartsWith("{\rtf1\ansi\ansicpg1252\deff0\deflang1040{\fonttbl{\f0\fswiss\fcharset0 Arial;}{\f1", testo)
         Assert.Contains("Volume del vaso Vn: = Ve / (1 - P1 / P2 ) \tab Vn\tab 4,0\tab L", testo)
 
