@@ -624,9 +624,7 @@ Module MdGlob
                 stringa = MyReader.ReadLine
                 ' A flag line shorter than ten characters throws, and Leggi returns False.
                 chiuso = stringa.Substring(0, 1) = "C"
-                ' Only an X checks the box; any other value leaves its current state. The same
-                ' holds for the three boxes below.
-                If stringa.Substring(1, 1) = "X" Then frmMain.CheckBoxRisc.Checked = True
+                frmMain.CheckBoxRisc.Checked = stringa.Substring(1, 1) = "X"
                 If stringa.Substring(3, 1) = "N" Then
                     frmMain.Rbtn1.Checked = True
                 Else
@@ -651,9 +649,9 @@ Module MdGlob
                 bmonofase = stringa.Substring(7, 1) = "X"
                 bstoppompe = stringa.Substring(8, 1) = "X"
                 bduecirc = stringa.Substring(9, 1) = "X"
-                If bmonofase Then frmMain.CheckMono.Checked = True
-                If bduecirc Then frmMain.Check2Circ.Checked = True
-                If bstoppompe Then frmMain.CheckBlkPompe.Checked = True
+                frmMain.CheckMono.Checked = bmonofase
+                frmMain.Check2Circ.Checked = bduecirc
+                frmMain.CheckBlkPompe.Checked = bstoppompe
                 frmMain.txtProt.Text = MyReader.ReadLine
                 hi = CSng(Double.Parse(MyReader.ReadLine))
                 frmMain.TxtHi.Text = hi.ToString
@@ -720,7 +718,7 @@ Module MdGlob
                         .vasolt = CInt(Double.Parse(MyReader.ReadLine))
                         .MetroPiu = CSng(Double.Parse(MyReader.ReadLine))
                         .circuiti = CShort(Double.Parse(MyReader.ReadLine))
-                        .VasiBollo = CSng(Double.Parse(MyReader.ReadLine))
+                        .VasiBollo = CSng(Double.Parse(MyReader.ReadLine.Replace(".", ",")))
                         .numVsic = CShort(Double.Parse(MyReader.ReadLine))
                         .phivalvNdx = CShort(Double.Parse(MyReader.ReadLine))
                         ' Discarded placeholder line.

@@ -26,8 +26,9 @@ Partial Public Class frmMain
             Else
                 MessageBox.Show("File difettoso", "Errore file", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
-        Else
-            ' Cancelling does not leave the form empty: chiuso is set and Nuova(0) is called.
+        ElseIf sender Is Me Then
+            ' Cancelling at start, where frmMain_Load passes Me, does not leave the form empty:
+            ' chiuso is set and Nuova(0) is called. From the menu the plant is kept.
             chiuso = True
             Call Nuova(0)
         End If
@@ -308,6 +309,7 @@ Partial Public Class frmMain
     Private Sub TxtHi_LostFocus(sender As Object, e As System.EventArgs) Handles TxtHi.LostFocus
         Dim sngHW As Single
 
+        If Not Double.TryParse(TxtHi.Text, Nothing) Then Exit Sub
         sngHW = Double.Parse(TxtHi.Text)
         ' The sum with the other height must stay at or below 70. On rejection the box goes back
         ' to the stored hi, which is only overwritten once both checks pass.
@@ -331,6 +333,7 @@ Partial Public Class frmMain
     Private Sub TxtHi3_LostFocus(sender As Object, e As EventArgs) Handles TxtHi3.LostFocus
         Dim sngHW As Single
 
+        If Not Double.TryParse(TxtHi3.Text, Nothing) Then Exit Sub
         sngHW = Double.Parse(TxtHi3.Text)
         ' Same two checks as TxtHi, with the roles of hi and hi3 swapped. hi3 is kept unchanged
         ' until both pass.
@@ -349,11 +352,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtSovra_LostFocus(sender As Object, e As EventArgs) Handles txtSovra.LostFocus
+        If Not Integer.TryParse(txtSovra.Text, Nothing) Then Exit Sub
         SicSovraPrex = Integer.Parse(txtSovra.Text)
         Call DisCaldaia(Ncaldaia)
     End Sub
 
     Private Sub TxtTmax_LostFocus(sender As Object, e As EventArgs) Handles TxtTmax.LostFocus
+        If Not Double.TryParse(TxtTmax.Text, Nothing) Then Exit Sub
         tmax = Double.Parse(TxtTmax.Text)
         ' Expansion fraction grows with the square of tmax. For tmax = 90: 0.00039 * 8100 = 3.159,
         ' plus 0.31 gives 3.469, divided by 100 gives 0.03469.
@@ -364,6 +369,7 @@ Partial Public Class frmMain
     Private Sub txtH2oAp_LostFocus(sender As Object, e As EventArgs) Handles txtH2oAp.LostFocus
         Dim intH2o As Integer
 
+        If Not Double.TryParse(txtH2oAp.Text, Nothing) Then Exit Sub
         ' Double.Parse is assigned to an Integer, so the value is rounded to the nearest even on
         ' ties: "12.5" becomes 12 and "13.5" becomes 14.
         intH2o = Double.Parse(txtH2oAp.Text)

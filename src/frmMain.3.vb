@@ -39,6 +39,7 @@ Partial Public Class frmMain
         End With
     End Sub
     Private Sub TxtBolloCld_LostFocus(sender As Object, e As EventArgs) Handles TxtBolloCld.LostFocus
+        If Not Double.TryParse(TxtBolloCld.Text, Nothing) Then Exit Sub
         Caldaia(Ncaldaia).pmax = Double.Parse(TxtBolloCld.Text)
         Controlla()
     End Sub
@@ -49,10 +50,12 @@ Partial Public Class frmMain
         Caldaia(Ncaldaia).ndxCodCald = CmbTipoCald.SelectedIndex
     End Sub
     Private Sub TxtKWfoc_LostFocus(sender As Object, e As EventArgs) Handles TxtKWfoc.LostFocus
+        If Not Double.TryParse(TxtKWfoc.Text, Nothing) Then Exit Sub
         Caldaia(Ncaldaia).kWfoc = Double.Parse(TxtKWfoc.Text)
         Controlla()
     End Sub
     Private Sub TxtKWResi_TextChanged(sender As Object, e As EventArgs) Handles TxtKWResi.TextChanged
+        If Not Double.TryParse(TxtKWResi.Text, Nothing) Then Exit Sub
         Caldaia(Ncaldaia).kWnom = Double.Parse(TxtKWResi.Text)
         Controlla()
     End Sub
@@ -76,9 +79,11 @@ Partial Public Class frmMain
         Caldaia(Ncaldaia).flussostato = ChkFlussostato.Checked
     End Sub
     Private Sub txtNumCirc_LostFocus(sender As Object, e As EventArgs) Handles txtNumCirc.LostFocus
+        If Not Double.TryParse(txtNumCirc.Text, Nothing) Then Exit Sub
         Caldaia(Ncaldaia).circuiti = Double.Parse(txtNumCirc.Text)
     End Sub
     Private Sub TxtH2o_LostFocus(sender As Object, e As EventArgs) Handles TxtH2o.LostFocus
+        If Not Double.TryParse(TxtH2o.Text, Nothing) Then Exit Sub
         ' h2oRif differs from h2o only when other boilers share this vessel. The total is then
         ' shifted by the change. For example, 300 - 100 + 150 = 350.
         If Caldaia(Ncaldaia).h2oRif <> Caldaia(Ncaldaia).h2o Then
@@ -91,11 +96,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub txtMtsopraVaso_LostFocus(sender As Object, e As EventArgs) Handles txtMtsopraVaso.LostFocus
+        If Not Double.TryParse(txtMtsopraVaso.Text, Nothing) Then Exit Sub
         Caldaia(Ncaldaia).MetroPiu = Double.Parse(txtMtsopraVaso.Text)
         Controlla()
     End Sub
 
     Private Sub TxtVasiBl_LostFocus(sender As Object, e As EventArgs) Handles TxtVasiBl.LostFocus
+        If Not Double.TryParse(TxtVasiBl.Text, Nothing) Then Exit Sub
         Caldaia(Ncaldaia).VasiBollo = Double.Parse(TxtVasiBl.Text)
         Controlla()
     End Sub
@@ -105,6 +112,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TxtVasoL_LostFocus(sender As Object, e As EventArgs) Handles TxtVasoL.LostFocus
+        If Not Double.TryParse(TxtVasoL.Text, Nothing) Then Exit Sub
         ' CInt rounds half to even, so 10.5 L is stored as 10.
         Caldaia(Ncaldaia).vasolt = CInt(Double.Parse(TxtVasoL.Text))
         Controlla()
@@ -125,6 +133,7 @@ Partial Public Class frmMain
         End If
     End Sub
     Private Sub txtVolPrePre_LostFocus(sender As Object, e As EventArgs) Handles txtVolPrePre.LostFocus
+        If Not Integer.TryParse(txtVolPrePre.Text, Nothing) Then Exit Sub
         Caldaia(Ncaldaia).PrePre = Integer.Parse(txtVolPrePre.Text)
     End Sub
 
@@ -141,6 +150,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub TxtPmin_LostFocus(sender As Object, e As EventArgs) Handles TxtPmin.LostFocus
+        If Not Double.TryParse(TxtPmin.Text, Nothing) Then Exit Sub
         PrexMin = Double.Parse(TxtPmin.Text)
     End Sub
 
@@ -356,7 +366,7 @@ Partial Public Class frmMain
                 ' PrexMin is in bar and hi in tenths of bar, hence the ×10.
                 If hi < PrexMin * 10 Then msg = msg + "Taratura pressostato di min. > idrostatica" + Acp
                 If .kWnom >= .kWfoc Then msg = msg + "Pot. termica > portata " + Acp
-                If .pmax / 10 < hi Then msg = msg + "Bollo caldaia insufficiente" + Acp
+                If .pmax * 10 < hi Then msg = msg + "Bollo caldaia insufficiente" + Acp
                 If tmax > 90 And .bsld(0) And (.combust = 0 Or .combust = 6) Then msg = msg + "T. max per comb. solidi <= 90°C" + Acp
                 If msg = "" Then lblContVA.Text = "Nessun problema" Else lblContVA.Text = msg
                 For i As Integer = 0 To 5
@@ -392,6 +402,7 @@ Partial Public Class frmMain
         testo = CStr(sender.text)
         n = CByte(nome.Substring(1, 1)) - 1
         campo = nome.Substring(2, 1)
+        If campo <> "a" And Not Double.TryParse(testo.Replace(".", ","), Nothing) Then Exit Sub
         With Circuito(n)
             Select Case campo
                 Case "a"

@@ -3,8 +3,9 @@ Friend Class frmTermico
 
     Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
         With Caldaia(Ncaldaia)
-            ' Parsed first: empty or non-numeric text throws before any field is written, so the
+            ' Checked first: empty or non-numeric text leaves before any field is written, so the
             ' boiler keeps its old values and the dialog stays open.
+            If Not Double.TryParse(txTermicoKgH.Text, Nothing) Then Exit Sub
             .termicokgh = Double.Parse(txTermicoKgH.Text)
             .termicosist = txTermicoSistReintegro.Text
             .termicobl = CheckTermicoBlocco.CheckState = System.Windows.Forms.CheckState.Checked

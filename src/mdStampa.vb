@@ -21,7 +21,7 @@ Module mdStampa
 
         ' The PDF path comes from the project path by text replacement, so the PDF sits beside the
         ' .idn file.
-        strFile = nomelav.Replace("idn", "pdf")
+        strFile = nomelav.Replace(".idn", ".pdf")
         ' Declining to overwrite ends the routine before any boiler total is touched.
         If System.IO.File.Exists(strFile) Then continua = MessageBox.Show("Il file " & strFile & Acp & "esiste, sovrascrivo ?", "File esistente", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes
         If Not continua Then Exit Sub
@@ -1137,7 +1137,7 @@ Module mdStampa
             .DrawText(2, 10.7, "F          A tubi d'acqua/fumo", "Fnt1", 9)
             .DrawText(2, 10.1, "G          Scambiatore", "Fnt1", 9)
             .DrawText(2, 9.5, "H          A condensazione", "Fnt1", 9)
-            .DrawText(2, 8.9, "A          Altri tipi", "Fnt1", 9)
+            .DrawText(2, 8.9, "V          Altri tipi", "Fnt1", 9)
 
 
             .Rectangle(8.5, 8.6, 11.5, 4.2)
@@ -1541,7 +1541,7 @@ Module mdStampa
                     ' as an absolute value. hi 12 and hi3 3 give 1.5 bar and P1 2.5 bar.
                     h3 = (hi + hi3) / 10
                     p1 = h3 + 1
-                    p2 = pValvSicNdx * (1 + SicSovraPrex / 100) + 1
+                    p2 = pValvSic * (1 + SicSovraPrex / 100) + 1
                     vaso = 0
                     irim = 0
                     '-------------acmp-totale--------------------
@@ -1673,7 +1673,7 @@ Module mdStampa
                     rel = temp & rel
                 End If
 
-                System.IO.File.WriteAllText(filex, rel)
+                System.IO.File.WriteAllText(filex, rel, System.Text.Encoding.GetEncoding(1252))
 
 
             End If
@@ -1819,7 +1819,7 @@ Module mdStampa
                 End If
 
                 rel &= "}"
-                System.IO.File.WriteAllText(filex, rel)
+                System.IO.File.WriteAllText(filex, rel, System.Text.Encoding.GetEncoding(1252))
             End If
             Process.Start(filex)
 
@@ -2077,7 +2077,7 @@ Module mdStampa
                 ' below shows its message, and nothing is written.
                 Dim text As String = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\intest.rtf")
                 rel = text.Substring(0, text.Length - 1) & rel
-                System.IO.File.WriteAllText(filex, rel)
+                System.IO.File.WriteAllText(filex, rel, System.Text.Encoding.GetEncoding(1252))
 
             End If
             ' This also runs when overwriting was declined, so the existing file is opened.

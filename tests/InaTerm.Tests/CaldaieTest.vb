@@ -12,6 +12,12 @@ Public Class CaldaieTest
             Assert.Contains("Vaso insufficiente", .LblProbl.Text)
             Scrivi(.TxtVasoL, "35")
             Assert.Equal("Nessun problema", .LblProbl.Text)
+            For Each campo As TextBox In {.TxtBolloCld, .TxtKWfoc, .txtNumCirc, .TxtH2o, .txtMtsopraVaso, .TxtVasiBl, .TxtVasoL, .txtVolPrePre}
+                Scrivi(campo, "")
+            Next
+            .TxtKWResi.Text = "-"
+            Assert.Equal(35, Caldaia(0).vasolt)
+            Assert.Equal(100, Caldaia(0).kWnom)
             .TxtKWResi.Text = "600"
             Assert.Contains("Portata valvole insufficiente", .LblProbl.Text)
             Assert.Contains("Occorrono due valvole di sicurezza", .LblProbl.Text)
@@ -60,6 +66,7 @@ Public Class CaldaieTest
                          Dim t As frmTermico = CType(f, frmTermico)
                          ' Digitato come l'utente: il filtro DEC cambia il punto in virgola.
                          t.txTermicoKgH.Text = ""
+                         t.btnOK.PerformClick()
                          For Each tasto As Char In "350.5"
                              t.txTermicoKgH.Text &= Digita(t.txTermicoKgH, tasto)
                          Next

@@ -16,6 +16,8 @@ Public Class CircuitiTest
             Assert.Equal("20,3", .ToolTip.GetToolTip(.C1c))
             Assert.Equal(Color.Red, .C1c.ForeColor)
             Scrivi(.C1c, "25")
+            Scrivi(.C1b, "")
+            Assert.Equal(400, Circuito(0).H2o)
             Assert.Equal(Color.Black, .C1c.ForeColor)
             Scrivi(.C1g, "15")
             Assert.Equal(Color.Red, .C1g.ForeColor)

@@ -60,6 +60,13 @@ Public Class DatiTest
             Assert.Equal(1.5F, PrexMin)
             .CmbDest.SelectedIndex = 4
             Assert.Equal(4, ndxDest)
+            ' Un campo lasciato vuoto non cambia il valore.
+            For Each campo As TextBox In {.TxtHi, .TxtHi3, .txtSovra, .TxtTmax, .txtH2oAp, .TxtPmin}
+                Scrivi(campo, "")
+            Next
+            Assert.Equal(20, hi)
+            Assert.Equal(750, acqua)
+            Assert.Equal(1.5F, PrexMin)
             .CheckBlkPompe.Checked = True
             .CheckModulare.Checked = True
             Assert.True(bstoppompe)

@@ -16,6 +16,10 @@ Public Class FileTest
             Assert.Equal("", .ISPESL_sede.Text)
             Assert.Equal(0, nCaldTot)
             Assert.Equal(10, Caldaia(0).MetroPiu)
+            ' Bollo 5 bar e altezza 10 m (1 bar): basta; 0,5 bar no.
+            Assert.DoesNotContain("Bollo caldaia insufficiente", .lblContVA.Text)
+            Scrivi(.TxtBolloCld, "0,5")
+            Assert.Contains("Bollo caldaia insufficiente", .lblContVA.Text)
             .Tab.SelectedIndex = 1
             Assert.True(.pnlGenA.Visible)
             .mnuNuovoC.PerformClick()
@@ -32,13 +36,19 @@ Public Class FileTest
             .Impianto_Citta.Text = "Pisa"
             SalvaCome(file)
             .mnuNuovoC.PerformClick()
+            .CheckMono.Checked = True
             .Tab.SelectedTab = .TabCald
             Rispondi(Sub() .mnuApri.PerformClick(), ScegliFile(file))
             Assert.Equal("Pisa", .Impianto_Citta.Text)
+            Assert.False(.CheckMono.Checked)
             Assert.Equal(0, .Tab.SelectedIndex)
             Assert.Equal("INAIL - " & file, .Text)
             Assert.Equal({file}, Ultimi4File)
             Assert.Equal(file, .FileMenu.DropDownItems(11).Tag)
+            ' Annullare il dialogo lascia l'impianto aperto com'è.
+            Scrivi(.TxtCostruttore, "Gamma")
+            Rispondi(Sub() .mnuApri.PerformClick(), Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = "Cancel").PerformClick())
+            Assert.Equal("Gamma", Caldaia(0).Costr)
 
             Dim rotto As String = Percorso("rotto.idn")
             IO.File.WriteAllText(rotto, "INAIL-NET" & vbCrLf & "ROMA")
@@ -62,6 +72,7 @@ Public Class FileTest
             .btnAggCaldaia.PerformClick()
             Scrivi(.TxtCostruttore, "Beta")
             Scrivi(.TxtBolloCld, "6,5")
+            Scrivi(.TxtVasiBl, "2,5")
             .CmbCondividi.SelectedIndex = 1
             Scrivi(.C2a, "Nord")
             Scrivi(.C2b, "120,5")
@@ -83,6 +94,7 @@ Public Class FileTest
             Assert.Equal("Beta", Caldaia(1).Costr)
             Assert.Equal("nota", Caldaia(1).nota1)
             Assert.Equal(6.5F, Caldaia(1).pmax)
+            Assert.Equal(2.5F, Caldaia(1).VasiBollo)
             Assert.Equal(1, Caldaia(1).condividi)
             Assert.Equal("Nord", Circuito(1).nome)
             Assert.Equal(120.5F, Circuito(1).H2o)
