@@ -24,7 +24,7 @@ Public Class StampaTest
     End Sub
 
     Private Shared Function Leggi(nome As String) As String
-        Return File.ReadAllText(Percorso(nome))
+        Return File.ReadAllText(Percorso(nome), Text.Encoding.GetEncoding(1252))
     End Function
 
     ''' <summary>
@@ -68,7 +68,7 @@ Public Class StampaTest
         Rispondi(Sub() Principale.mnuRelazione.PerformClick())
         Dim testo As String = Leggi("singolo_Relazione.rtf")
         Assert.Contains("reintegro di tipo parziale.", testo)
-        Assert.Contains("È installata", File.ReadAllText(Percorso("singolo_Relazione.rtf"), Text.Encoding.GetEncoding(1252)))
+        Assert.Contains("È installata", testo)
         Assert.StartsWith("{\rtf1\ansi\ansicpg1252\deff0\deflang1040{\fonttbl{\f0\fswiss\fcharset0 Arial;}{\f1", testo)
         Assert.Contains("Volume del vaso Vn: = Ve / (1 - P1 / P2 ) \tab Vn\tab 4,0\tab L", testo)
 
