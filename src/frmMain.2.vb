@@ -28,9 +28,10 @@ Partial Public Class frmMain
             End If
         ElseIf sender Is Me Then
             ' Cancelling at start, where frmMain_Load passes Me, does not leave the form empty:
-            ' chiuso is set and Nuova(0) is called. From the menu the plant is kept.
+            ' chiuso is set and a new closed plant is started, with its name, as CHIUSO does.
+            ' From the menu the plant is kept.
             chiuso = True
-            Call Nuova(0)
+            Call NuovoImp()
         End If
     End Sub
 

@@ -23,6 +23,14 @@ Public Class AvvioTest
         Assert.Equal({"frmApCh"}, Messaggi)
         Assert.Equal("Pisa", Citta)
         Assert.Equal(recente, Principale.FileMenu.DropDownItems(11).Tag)
+
+        ' ESISTENTE e poi Annulla: un impianto chiuso nuovo, che Salva scrive.
+        Avvia(alDialogo:=Sub(f) f.Controls.OfType(Of Button).First(Function(b) b.Text = "Cancel").PerformClick())
+        Assert.True(chiuso)
+        Assert.Equal("3", Principale.CmbPrexV.SelectedItem)
+        Principale.mnuSalva.PerformClick()
+        Assert.True(File.Exists(nomelav))
+        File.Delete(nomelav)
     End Sub
 
     <Fact>

@@ -29,9 +29,10 @@ Friend Module Programma
 
     ''' <summary>
     ''' Mette i file di dati accanto all'eseguibile, scrive Inaterm.ini (o lo toglie, senza ini) e
-    ''' apre una finestra principale nuova, scegliendo CHIUSO.
+    ''' apre una finestra principale nuova, scegliendo CHIUSO; con alDialogo sceglie ESISTENTE e
+    ''' alDialogo risponde al dialogo di file.
     ''' </summary>
-    Public Sub Avvia(Optional ini As String = Nothing)
+    Public Sub Avvia(Optional ini As String = Nothing, Optional alDialogo As Action(Of Form) = Nothing)
         ' Il form di un test precedente resta nascosto: chiuderlo ne svuoterebbe le combo, e i
         ' loro gestori scatterebbero come se l'utente avesse scelto.
         With Global.InaTerm.My.MyProject.Forms
@@ -52,7 +53,8 @@ Friend Module Programma
         dfDirectory = ""
         Citta = Nothing
         Ultimi4File.Clear()
-        Rispondi(Sub() Principale.Show())
+        chiuso = False
+        Rispondi(Sub() Principale.Show(), alDialogo)
     End Sub
 
     ''' <summary>
@@ -77,7 +79,7 @@ Friend Module Programma
             If Not f.Modal OrElse Not f.Visible Then Continue For
             If TypeOf f Is frmApCh Then
                 Messaggi.Add("frmApCh")
-                CType(f, frmApCh).Button1.PerformClick()
+                If AlDialogo Is Nothing Then CType(f, frmApCh).Button1.PerformClick() Else CType(f, frmApCh).btnEsiste.PerformClick()
             ElseIf f.GetType.Name = "MessageBoxForm" Then
                 Messaggi.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = DialogResult.Yes
