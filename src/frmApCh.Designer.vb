@@ -22,30 +22,30 @@ Partial Class frmApCh
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btnChiuso = New System.Windows.Forms.Button()
+        Me.btnAperto = New System.Windows.Forms.Button()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.btnEsiste = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        'Button1
+        'btnChiuso
         '
-        Me.Button1.Location = New System.Drawing.Point(12, 88)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(75, 23)
-        Me.Button1.TabIndex = 0
-        Me.Button1.Text = "CHIUSO"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnChiuso.Location = New System.Drawing.Point(12, 88)
+        Me.btnChiuso.Name = "btnChiuso"
+        Me.btnChiuso.Size = New System.Drawing.Size(75, 23)
+        Me.btnChiuso.TabIndex = 0
+        Me.btnChiuso.Text = "CHIUSO"
+        Me.btnChiuso.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnAperto
         '
-        Me.Button2.Enabled = False
-        Me.Button2.Location = New System.Drawing.Point(118, 88)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(75, 23)
-        Me.Button2.TabIndex = 1
-        Me.Button2.Text = "APERTO"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnAperto.Enabled = False
+        Me.btnAperto.Location = New System.Drawing.Point(118, 88)
+        Me.btnAperto.Name = "btnAperto"
+        Me.btnAperto.Size = New System.Drawing.Size(75, 23)
+        Me.btnAperto.TabIndex = 1
+        Me.btnAperto.Text = "APERTO"
+        Me.btnAperto.UseVisualStyleBackColor = True
         '
         'Label1
         '
@@ -72,8 +72,8 @@ Partial Class frmApCh
         Me.ClientSize = New System.Drawing.Size(305, 124)
         Me.Controls.Add(Me.btnEsiste)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnAperto)
+        Me.Controls.Add(Me.btnChiuso)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -83,8 +83,8 @@ Partial Class frmApCh
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnChiuso As System.Windows.Forms.Button
+    Friend WithEvents btnAperto As System.Windows.Forms.Button
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents btnEsiste As System.Windows.Forms.Button
 End Class

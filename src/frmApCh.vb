@@ -1,13 +1,13 @@
 Public Class frmApCh
     Dim OKclose As Boolean = False
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+    Private Sub btnChiuso_Click(sender As System.Object, e As System.EventArgs) Handles btnChiuso.Click
         chiuso = True
         ' Must be set before Close, or FormClosing cancels it.
         OKclose = True
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+    Private Sub btnAperto_Click(sender As System.Object, e As System.EventArgs) Handles btnAperto.Click
         chiuso = False
         OKclose = True
         Me.Close()

@@ -19,8 +19,8 @@ Partial Class frmTermico
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
 	Public ToolTip1 As System.Windows.Forms.ToolTip
-	Public WithEvents Option2 As System.Windows.Forms.RadioButton
-	Public WithEvents Option1 As System.Windows.Forms.RadioButton
+	Public WithEvents optTotale As System.Windows.Forms.RadioButton
+	Public WithEvents optParziale As System.Windows.Forms.RadioButton
 	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
 	Public WithEvents CheckTermicoBlocco As System.Windows.Forms.CheckBox
 	Public WithEvents txTermicoSistReintegro As System.Windows.Forms.TextBox
@@ -35,8 +35,8 @@ Partial Class frmTermico
 		Me.components = New System.ComponentModel.Container
 		Me.ToolTip1 = New System.Windows.Forms.ToolTip(components)
 		Me.Frame1 = New System.Windows.Forms.GroupBox
-		Me.Option2 = New System.Windows.Forms.RadioButton
-		Me.Option1 = New System.Windows.Forms.RadioButton
+		Me.optTotale = New System.Windows.Forms.RadioButton
+		Me.optParziale = New System.Windows.Forms.RadioButton
 		Me.txTermicoKgH = New System.Windows.Forms.TextBox
 		Me.CheckTermicoBlocco = New System.Windows.Forms.CheckBox
 		Me.txTermicoSistReintegro = New System.Windows.Forms.TextBox
@@ -46,8 +46,8 @@ Partial Class frmTermico
 		Me.Frame1.SuspendLayout()
 		Me.SuspendLayout()
 		Me.Frame1.BackColor = System.Drawing.SystemColors.Control
-		Me.Frame1.Controls.Add(Option2)
-		Me.Frame1.Controls.Add(Option1)
+		Me.Frame1.Controls.Add(optTotale)
+		Me.Frame1.Controls.Add(optParziale)
 		Me.Frame1.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.Frame1.Location = New System.Drawing.Point(8, 76)
 		Me.Frame1.Name = "Frame1"
@@ -58,28 +58,28 @@ Partial Class frmTermico
 		Me.Frame1.TabStop = False
 		Me.Frame1.Text = "Tipo di reintegro"
 		Me.ToolTip1.SetToolTip(Me.Frame1, "Marcare PARZIALE anche se è senza reintegro")
-		Me.Option2.BackColor = System.Drawing.SystemColors.Control
-		Me.Option2.Cursor = System.Windows.Forms.Cursors.Default
-		Me.Option2.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Option2.Location = New System.Drawing.Point(160, 16)
-		Me.Option2.Name = "Option2"
-		Me.Option2.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Option2.Size = New System.Drawing.Size(105, 42)
-		Me.Option2.TabIndex = 8
-		Me.Option2.TabStop = True
-		Me.Option2.Text = "Totale"
-		Me.Option2.UseVisualStyleBackColor = False
-		Me.Option1.BackColor = System.Drawing.SystemColors.Control
-		Me.Option1.Cursor = System.Windows.Forms.Cursors.Default
-		Me.Option1.ForeColor = System.Drawing.SystemColors.ControlText
-		Me.Option1.Location = New System.Drawing.Point(8, 16)
-		Me.Option1.Name = "Option1"
-		Me.Option1.RightToLeft = System.Windows.Forms.RightToLeft.No
-		Me.Option1.Size = New System.Drawing.Size(137, 42)
-		Me.Option1.TabIndex = 7
-		Me.Option1.TabStop = True
-		Me.Option1.Text = "Reintegro parziale"
-		Me.Option1.UseVisualStyleBackColor = False
+		Me.optTotale.BackColor = System.Drawing.SystemColors.Control
+		Me.optTotale.Cursor = System.Windows.Forms.Cursors.Default
+		Me.optTotale.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.optTotale.Location = New System.Drawing.Point(160, 16)
+		Me.optTotale.Name = "optTotale"
+		Me.optTotale.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.optTotale.Size = New System.Drawing.Size(105, 42)
+		Me.optTotale.TabIndex = 8
+		Me.optTotale.TabStop = True
+		Me.optTotale.Text = "Totale"
+		Me.optTotale.UseVisualStyleBackColor = False
+		Me.optParziale.BackColor = System.Drawing.SystemColors.Control
+		Me.optParziale.Cursor = System.Windows.Forms.Cursors.Default
+		Me.optParziale.ForeColor = System.Drawing.SystemColors.ControlText
+		Me.optParziale.Location = New System.Drawing.Point(8, 16)
+		Me.optParziale.Name = "optParziale"
+		Me.optParziale.RightToLeft = System.Windows.Forms.RightToLeft.No
+		Me.optParziale.Size = New System.Drawing.Size(137, 42)
+		Me.optParziale.TabIndex = 7
+		Me.optParziale.TabStop = True
+		Me.optParziale.Text = "Reintegro parziale"
+		Me.optParziale.UseVisualStyleBackColor = False
 		Me.txTermicoKgH.AcceptsReturn = True
 		Me.txTermicoKgH.BackColor = System.Drawing.SystemColors.Window
 		Me.txTermicoKgH.Cursor = System.Windows.Forms.Cursors.IBeam

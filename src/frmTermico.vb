@@ -10,24 +10,24 @@ Friend Class frmTermico
             .termicosist = txTermicoSistReintegro.Text
             .termicobl = CheckTermicoBlocco.CheckState = System.Windows.Forms.CheckState.Checked
             ' True means partial top-up; Totale stores False.
-            .termicotipor = Option1.Checked
+            .termicotipor = optParziale.Checked
         End With
         Me.Close()
     End Sub
 
     Private Sub frmTermico_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        With Caldaia(ncaldaia)
-            txtermicokgh.Text = .termicokgh
-            txtermicosistreintegro.Text = .termicosist
+        With Caldaia(Ncaldaia)
+            txTermicoKgH.Text = .termicokgh
+            txTermicoSistReintegro.Text = .termicosist
             If .termicotipor Then
-                option1.Checked = True
+                optParziale.Checked = True
             Else
-                option2.Checked = True
+                optTotale.Checked = True
             End If
             If .termicobl Then
-                checktermicoblocco.CheckState = System.Windows.Forms.CheckState.Checked
+                CheckTermicoBlocco.CheckState = System.Windows.Forms.CheckState.Checked
             Else
-                checktermicoblocco.CheckState = System.Windows.Forms.CheckState.Unchecked
+                CheckTermicoBlocco.CheckState = System.Windows.Forms.CheckState.Unchecked
             End If
         End With
     End Sub

@@ -71,7 +71,7 @@ Public Class CaldaieTest
                              t.txTermicoKgH.Text &= Digita(t.txTermicoKgH, tasto)
                          Next
                          t.txTermicoSistReintegro.Text = "rete idrica"
-                         t.Option1.Checked = True
+                         t.optParziale.Checked = True
                          t.CheckTermicoBlocco.Checked = True
                          t.btnOK.PerformClick()
                      End Sub)

@@ -79,7 +79,7 @@ Friend Module Programma
             If Not f.Modal OrElse Not f.Visible Then Continue For
             If TypeOf f Is frmApCh Then
                 Messaggi.Add("frmApCh")
-                If AlDialogo Is Nothing Then CType(f, frmApCh).Button1.PerformClick() Else CType(f, frmApCh).btnEsiste.PerformClick()
+                If AlDialogo Is Nothing Then CType(f, frmApCh).btnChiuso.PerformClick() Else CType(f, frmApCh).btnEsiste.PerformClick()
             ElseIf f.GetType.Name = "MessageBoxForm" Then
                 Messaggi.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = DialogResult.Yes

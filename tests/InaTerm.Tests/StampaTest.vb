@@ -61,7 +61,7 @@ Public Class StampaTest
                  Sub(f)
                      Dim t As frmTermico = CType(f, frmTermico)
                      t.txTermicoKgH.Text = "150"
-                     t.Option1.Checked = True
+                     t.optParziale.Checked = True
                      t.btnOK.PerformClick()
                  End Sub)
         SalvaCome(Percorso("singolo.idn"))
