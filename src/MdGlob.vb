@@ -231,10 +231,10 @@ Module MdGlob
             writer.WriteLine(SicSovraPrex.ToString)
             writer.WriteLine(frmMain.CmbPrexV.SelectedIndex.ToString)
             writer.WriteLine(frmMain.TxtAnno.Text)
-            writer.WriteLine(frmMain.TxtBollLt.Text.ToString)
-            writer.WriteLine(frmMain.TxtBollBar.Text.ToString)
-            writer.WriteLine(frmMain.TxtBollVsDN.Text.ToString)
-            writer.WriteLine(frmMain.TxtBollVsicBar.Text.ToString)
+            writer.WriteLine(frmMain.TxtBollLt.Text)
+            writer.WriteLine(frmMain.TxtBollBar.Text)
+            writer.WriteLine(frmMain.TxtBollVsDN.Text)
+            writer.WriteLine(frmMain.TxtBollVsicBar.Text)
             ' The count is stored, not the last index, and Leggi subtracts 1. With one boiler
             ' nCaldTot is 0 and "1" is written.
             writer.WriteLine(nCaldTot + 1)
@@ -351,7 +351,7 @@ Module MdGlob
         Finally
             ' The file is closed even when a write fails. Exceptions outside the circuit block
             ' still reach the caller.
-            If Not (writer Is Nothing) Then CType(writer, IDisposable).Dispose()
+            If Not (writer Is Nothing) Then writer.Dispose()
         End Try
     End Sub
 
@@ -397,7 +397,7 @@ Module MdGlob
         frmMain.TxtAppunti.Text = ""
         tmax = 90
         frmMain.TxtTmax.Text = CStr(tmax)
-        frmMain.TxtPmin.Text = CStr(5)
+        frmMain.TxtPmin.Text = "5"
         ' Expansion fraction from tmax. With tmax = 90: 0.00039 × 8100 = 3.159, plus 0.31 = 3.469,
         ' divided by 100 = 0.03469.
         espansione = (0.31 + (0.00039 * tmax * tmax)) / 100
@@ -414,7 +414,6 @@ Module MdGlob
         blModulari = False
         bmonofase = False
         bstoppompe = False
-        bduecirc = False
         bduecirc = False
         frmMain.CheckModulare.Checked = False
         frmMain.CheckMono.Checked = False
@@ -450,8 +449,7 @@ Module MdGlob
         ' ReDim without Preserve drops every boiler. Nuova then gives the single remaining slot
         ' its defaults, matching nCaldTot = 0.
         ReDim Caldaia(0)
-        Dim v As Short = 0
-        Nuova(v)
+        Nuova(0)
     End Sub
 
     Public Sub ZeroCirc()
@@ -527,14 +525,14 @@ Module MdGlob
     ''' </summary>
     Public Sub LeggiSedi()
         Dim i As Integer = -1
-        Dim fileReader As String = Application.StartupPath & "\SediInail.csv"
-        Dim fileInfo As New IO.FileInfo(fileReader)
+        Dim nomeFile As String = Application.StartupPath & "\SediInail.csv"
+        Dim fileInfo As New IO.FileInfo(nomeFile)
         If Not fileInfo.Exists Then
             ' A missing file ends the program right after this message.
             MessageBox.Show("Manca il file degli indirizzi INAIL", "Errore grave", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End
         End If
-        Dim MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(fileReader)
+        Dim MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(nomeFile)
         Dim campi() As String
         Dim j As Integer
         Try
@@ -576,9 +574,8 @@ Module MdGlob
     ''' </summary>
     Public Function Leggi(ByRef NomeFile As String) As Boolean 'apre il file di input impianto lav
         Dim stringa As String
-        Dim temp(1) As String
+        Dim codici(1) As String
         Try
-            Dim bool As Boolean
             Dim MyReader As New Microsoft.VisualBasic.FileIO.TextFieldParser(NomeFile)
             Try
                 ' The signature line is read but not checked.
@@ -599,9 +596,9 @@ Module MdGlob
                 stringa = MyReader.ReadLine
                 ' Files without "§" hold only the user's code, and Den_CFIVA is then emptied.
                 If stringa.Contains("§") Then
-                    temp = stringa.Split("§"c)
-                    frmMain.Utente_CFIVA.Text = temp(0)
-                    frmMain.Den_CFIVA.Text = temp(1)
+                    codici = stringa.Split("§"c)
+                    frmMain.Utente_CFIVA.Text = codici(0)
+                    frmMain.Den_CFIVA.Text = codici(1)
                 Else
                     frmMain.Utente_CFIVA.Text = stringa 'c.f.
                     frmMain.Den_CFIVA.Text = ""
@@ -690,7 +687,7 @@ Module MdGlob
                         stringa = MyReader.ReadLine & "              "
                         ' Unlike ndxDest, an unknown letter here and in the two lookups below is
                         ' not clamped and leaves -1.
-                        .ndxCodCald = CShort(Double.Parse(CStr("AFGHV".IndexOf(stringa.Substring(0, 1)))))
+                        .ndxCodCald = CShort("AFGHV".IndexOf(stringa.Substring(0, 1)))
                         .combust = CShort(Double.Parse(stringa.Substring(1, 1)) - 1)
                         .ndxvaso = CShort("PAD".IndexOf(stringa.Substring(2, 1)))
                         .ndxTipoV = CShort("QCO".IndexOf(stringa.Substring(3, 1)))
@@ -727,10 +724,10 @@ Module MdGlob
                         .termicosist = MyReader.ReadLine
                         ' When the line is not a number, TryParse leaves PrePre at 0. The same
                         ' applies to condividi below.
-                        bool = Double.TryParse(MyReader.ReadLine.Replace(".", ","), .PrePre)
+                        Double.TryParse(MyReader.ReadLine.Replace(".", ","), .PrePre)
                         .nota1 = MyReader.ReadLine
                         .nota2 = MyReader.ReadLine
-                        bool = Double.TryParse(MyReader.ReadLine, .condividi)
+                        Double.TryParse(MyReader.ReadLine, .condividi)
                         ' A shared-boiler reference is kept only when NET is set, the boiler is
                         ' not the first, and condividi - 1 does not exceed nCaldTot; otherwise it
                         ' becomes 0. With three boilers (nCaldTot = 2), condividi 3 is kept and 4
@@ -946,9 +943,9 @@ Module MdGlob
             If TypeOf (ctrl) Is TextBox Then
                 prm = CStr(ctrl.Tag)
                 Select Case prm
-                    Case CStr(2), CStr(3)
+                    Case "2", "3"
                         AddHandler ctrl.KeyPress, New KeyPressEventHandler(AddressOf INT_KeyPress)
-                    Case CStr(4), CStr(5), CStr(7)
+                    Case "4", "5", "7"
                         'scarico non decimale, aggiunta la velocitá
                         AddHandler ctrl.KeyPress, New KeyPressEventHandler(AddressOf DEC_KeyPress)
                 End Select
@@ -986,7 +983,7 @@ Module MdGlob
             Next
             writer.Close()
         Finally
-            If Not (writer Is Nothing) Then CType(writer, IDisposable).Dispose()
+            If Not (writer Is Nothing) Then writer.Dispose()
         End Try
     End Sub
 
@@ -1021,7 +1018,7 @@ Module MdGlob
                 ' becomes "".
                 dfDirectory = riga.Substring(0, riga.LastIndexOf("\") + 1)
             Finally
-                If r IsNot Nothing Then CType(r, IDisposable).Dispose()
+                If r IsNot Nothing Then r.Dispose()
             End Try
         Else
             ' Nothing is created here; the file reappears on the next ScriviIni.

@@ -25,15 +25,11 @@ Partial Public Class frmMain
 
             Dim Nome As String
             Dim cntrl As Control
-            Dim F As Form
             ' Labels are numbered from 1, so circuit 0 maps to field _C1c.
             Nome = "C" & (rg + 1) & "c"
 
             Try
-                Dim Nomee As String
-                Nomee = Nome
-                F = Me
-                cntrl = IndividuoControlloDalNome(Nomee, F)
+                cntrl = IndividuoControlloDalNome(Nome, Me)
 
                 With Circuito(rg)
                     ' The tooltip shows the required volume, and black means it fits in .vaso.
@@ -47,9 +43,7 @@ Partial Public Class frmMain
 
 
                 Nome = "C" & (rg + 1) & "g"
-                Nomee = Nome
-                F = Me
-                cntrl = IndividuoControlloDalNome(Nomee, F)
+                cntrl = IndividuoControlloDalNome(Nome, Me)
                 With Circuito(rg)
                     ' Diameters under 18 are shown in red.
                     If (.PhiTubo < 18) Then
@@ -73,14 +67,12 @@ Partial Public Class frmMain
     ''' no such field exists.
     ''' </summary>
     Public Shared Function IndividuoControlloDalNome(ByVal Nome As String, ByRef F As Form) As Control
-        Dim Fild As System.Reflection.FieldInfo
-        Dim Valore As Object
-        Fild = F.GetType.GetField("_" & Nome, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic)
-        If Fild Is Nothing Then
+        Dim Campo As System.Reflection.FieldInfo
+        Campo = F.GetType.GetField("_" & Nome, System.Reflection.BindingFlags.IgnoreCase Or System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.NonPublic)
+        If Campo Is Nothing Then
             Return Nothing
         End If
-        Valore = Fild.GetValue(F)
-        Return Valore
+        Return Campo.GetValue(F)
     End Function
 
     Private Sub CmbPrexV_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmbPrexV.SelectedIndexChanged

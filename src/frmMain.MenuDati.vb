@@ -1,5 +1,3 @@
-Imports System.Drawing.Printing
-Imports VB = Microsoft.VisualBasic
 Imports System.IO
 
 
@@ -144,18 +142,18 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LastFileClick(sender As System.Object, e As EventArgs)
-        Dim pippo As String
-        pippo = DirectCast(sender, ToolStripMenuItem).Tag
+        Dim nomeFile As String
+        nomeFile = DirectCast(sender, ToolStripMenuItem).Tag
         ' Any failure of Leggi is reported as a missing file and the entry is dropped from the
         ' recent list.
-        If Leggi(pippo) Then
-            nomelav = pippo
+        If Leggi(nomeFile) Then
+            nomelav = nomeFile
             Call AddMRU(nomelav)
             Me.Text = "InaTerm - " & nomelav
             AggiornaC_A()
         Else
             MessageBox.Show("File non trovato", "Errore file", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            EliminaDaMru(pippo)
+            EliminaDaMru(nomeFile)
         End If
 
     End Sub
@@ -194,9 +192,8 @@ Partial Public Class frmMain
         ' Only the first argument is used. It is loaded only if the file exists and Leggi
         ' succeeds; otherwise nomelav stays empty and the start dialog below is shown.
         If My.Application.CommandLineArgs.Count > 0 Then
-            Dim pClass As String = My.Application.CommandLineArgs(0)
             Dim pFile As FileInfo
-            pFile = New FileInfo(pClass)
+            pFile = New FileInfo(My.Application.CommandLineArgs(0))
             If pFile.Exists Then
                 If Leggi(My.Application.CommandLineArgs(0)) Then
                     nomelav = My.Application.CommandLineArgs(0)

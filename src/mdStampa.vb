@@ -1431,7 +1431,7 @@ Module mdStampa
                 rel &= "\plain\qc\f8\fs8 \par \par \plain\b\f8 (Come da Raccolta R-2009 e UNI-10412-1)\plain\f8 \par "
                 ' The degree sign is written as an RTF Unicode escape with a one-byte fallback, so
                 ' it survives in the RTF text.
-                rel &= "\plain\qj\f8\fs20 \par Oggetto: Impianto termico sito in " & frmMain.Impianto_indirizzo.Text.ToString.Replace("°", "\u176\'b0 ") & " - " & frmMain.Impianto_Citta.Text & " - " & frmMain.Impianto_Prov.Text & "\par \par "
+                rel &= "\plain\qj\f8\fs20 \par Oggetto: Impianto termico sito in " & frmMain.Impianto_indirizzo.Text.Replace("°", "\u176\'b0 ") & " - " & frmMain.Impianto_Citta.Text & " - " & frmMain.Impianto_Prov.Text & "\par \par "
 
                 '------------------ Caldaia  -----------------------------
                 rel &= "\plain\b\f8\fs20 CARATTERISTICHE GENERATORE/I DI CALORE\plain\f8\fs20 "
@@ -1512,10 +1512,6 @@ Module mdStampa
                             rel &= "- Sovrapressione:\tab " & SicSovraPrex.ToString("##") & "\tab %\par "
                             rel &= "- Dislivello valvola di sicurezza - vaso di espansione:\tab " & .MetroPiu.ToString("#0.0") & "\tab m\par "
                             rel &= "- Taratura valvola di sicurezza + sovrapressione valvola:\tab "
-                            Dim pval As Single = pValvSic
-                            Dim pmaggi As Single = 1 + SicSovraPrex * 0.01
-                            Dim pmetri As Single = .MetroPiu * 0.1
-                            Dim pmax As Single = pval * pmaggi + pmetri
                             ' This is the setting pressure plus overpressure: 3 bar with 10 %
                             ' prints 3.30.
                             rel &= (pValvSic * (1 + SicSovraPrex * 0.01)).ToString("##.00") & "\tab bar\par "
@@ -1664,13 +1660,13 @@ Module mdStampa
                     Dim text As String = System.IO.File.ReadAllText(My.Application.Info.DirectoryPath & "\intest.rtf")
                     rel = text.Substring(0, text.Length - 1) & rel
                 Else
-                    Dim temp As String
+                    Dim intestazione As String
                     ' Without intest.rtf a minimal RTF header with a notice is used, so the report
                     ' is still written.
-                    temp = "{\rtf1\ansi\ansicpg1252\deff0\deflang1040{\fonttbl{\f0\fswiss\fcharset0 Arial;}}"
-                    temp &= "\viewkind4\uc1\pard\f0\fs20 Non hai una tua intestazione !\par "
-                    temp &= "\par \par "
-                    rel = temp & rel
+                    intestazione = "{\rtf1\ansi\ansicpg1252\deff0\deflang1040{\fonttbl{\f0\fswiss\fcharset0 Arial;}}"
+                    intestazione &= "\viewkind4\uc1\pard\f0\fs20 Non hai una tua intestazione !\par "
+                    intestazione &= "\par \par "
+                    rel = intestazione & rel
                 End If
 
                 System.IO.File.WriteAllText(filex, rel, System.Text.Encoding.GetEncoding(1252))
@@ -1777,12 +1773,12 @@ Module mdStampa
                 rel &= "{\footer \pard\plain\par }\pard \plain\b\f16\fs20 \par \par \par \par \par \par \par "
                 rel &= "\pard\tx4536 \plain\f16\fs22 \tab Spett.le\par \plain\b\f16\fs22 \tab INAIL - Settore Ricerca, Certificazione e Verifica\par \plain\f16\fs22 \tab "
                 rel &= "\b\f16\fs22 \ Dipartimento di " & frmMain.ISPESL_sede.Text
-                rel &= "\plain\fs22 \tab \plain\b\f16\fs32 \par \plain\fs22 \tab \plain\b\f16\fs32 \par \plain\f16\fs16 \tab \plain\f16\fs22 " & frmMain.ISPESL_indirizzo.Text.ToString.Replace("°", "\u176\'b0 ")
+                rel &= "\plain\fs22 \tab \plain\b\f16\fs32 \par \plain\fs22 \tab \plain\b\f16\fs32 \par \plain\f16\fs16 \tab \plain\f16\fs22 " & frmMain.ISPESL_indirizzo.Text.Replace("°", "\u176\'b0 ")
                 rel &= "\plain\f16\fs16 \par \plain\fs22 \tab \tab \tab \plain\b\f16\fs32 \par \plain\f16\fs16 \tab \plain\f16\fs22 "
                 rel &= frmMain.ISPESL_CAP.Text & " " & frmMain.ISPESL_sede.Text & "\plain\f16\fs16 \par \plain\f16\fs22 \par \pard \par \par \pard\li993\fi-993\tx993 OGGETTO: Denuncia di impianto termico ad acqua calda, ai sensi dell'art. 18 del D.M. 01.12.75.\par "
 
                 rel &= "\par \trowd\trgaph10\trleft-10\trpaddl10\trpaddr10\trpaddfl3\trpaddfr3\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrt\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx9628\pard\intbl\nowidctlpar\fi-993\li993\tx1986\f1\fs22 UTENTE: "
-                rel &= frmMain.Utente_resp.Text & "\tab \tab " & frmMain.Utente_indir.Text.ToString.Replace("°", "\u176\'b0 ")
+                rel &= frmMain.Utente_resp.Text & "\tab \tab " & frmMain.Utente_indir.Text.Replace("°", "\u176\'b0 ")
                 rel &= "\f0\fs20\cell\row\trowd\trgaph10\trleft-10\trpaddl10\trpaddr10\trpaddfl3\trpaddfr3\clbrdrl\brdrw1\brdrs\brdrcf1\clbrdrr\brdrw1\brdrs\brdrcf1\clbrdrb\brdrw1\brdrs\brdrcf1 \cellx9628\pard\intbl\nowidctlpar\fi-993\li993\tx1986\f1\fs22 COMUNE: "
                 rel &= frmMain.Utente_citta.Text & "\tab \tab PROV. " & frmMain.Utente_prov.Text & "\tab \tab CAP " & frmMain.Utente_CAP.Text
                 rel &= "\f0\fs20\cell\row\pard\nowidctlpar\fi-993\li993\tx1986\par "
@@ -1793,12 +1789,12 @@ Module mdStampa
                 rel &= "\plain\f16\fs16 \tab \par \plain\f16\fs22 con sede sociale nel Comune di " & frmMain.Denunciante_citta.Text & "  " & frmMain.Denunciante_Prov.Text
 
                 rel &= "\par P.IVA/CF:  " & frmMain.Den_CFIVA.Text
-                rel &= "\par " & frmMain.Denunciante_indirizzo.Text.ToString.Replace("°", "\u176\'b0 ") & " \tab \tab \tab \tab \tab Tel. ______________ \par "
+                rel &= "\par " & frmMain.Denunciante_indirizzo.Text.Replace("°", "\u176\'b0 ") & " \tab \tab \tab \tab \tab Tel. ______________ \par "
                 rel &= "fax ________________________________   "
                 rel &= "nella sua qualit\'e0 di \tab " & frmMain.Denunciante_qualifica.Text
 
                 rel &= "\par \par\qc \plain\i\f16\fs20 C H I E D E\par \ql \plain\f16\fs20 \par \plain\f16\fs22 l'esame preventivo del progetto relativo all'impianto di riscaldamento installato nel Comune di \par "
-                rel &= frmMain.Impianto_Citta.Text & "   via " & frmMain.Impianto_indirizzo.Text.ToString.Replace("°", "\u176\'b0 ") & "   Prov. " & frmMain.Impianto_Prov.Text & "  CAP " & frmMain.Impianto_CAP.Text & "\par "
+                rel &= frmMain.Impianto_Citta.Text & "   via " & frmMain.Impianto_indirizzo.Text.Replace("°", "\u176\'b0 ") & "   Prov. " & frmMain.Impianto_Prov.Text & "  CAP " & frmMain.Impianto_CAP.Text & "\par "
                 rel &= "\par di cui si allega la documentazione in triplice copia\plain\fs22 \tab \plain\f16\fs22 \par "
                 rel &= "   In attesa di riscontro, porgo distinti saluti. \par \par "
 
@@ -1905,30 +1901,28 @@ Module mdStampa
     Private Sub MultiplaC(ByRef j As Integer)
         Dim p1, p2, h3 As Single
         Dim ve, vt, irim, ptar, potenza As Single
-        Dim a1 As Integer
         Dim h2otot As Integer = 0
         Dim i As Integer
 
-        Dim aaa() As String
-        Dim a3 As Integer
+        Dim elenco() As String
+        Dim ultimo As Integer
         '--------------------------condivide--------------------
         h3 = (hi + hi3) / 10
         p1 = h3 + 1
         p2 = pValvSic * (1 + SicSovraPrex / 100) + 1
         vt = 0
-        a1 = 0
         potenza = 0
         irim = 0
-        ' aaa lists the host first, then every boiler whose condividi points to it, in index
+        ' elenco lists the host first, then every boiler whose condividi points to it, in index
         ' order. Indices are stored as strings and converted back when used.
-        ReDim aaa(0)
-        a3 = 0
-        aaa(a3) = j
+        ReDim elenco(0)
+        ultimo = 0
+        elenco(ultimo) = j
         For i = 0 To nCaldTot
             If Caldaia(i).condividi - 1 = j And i <> j Then
-                a3 += 1
-                ReDim Preserve aaa(a3)
-                aaa(a3) = i
+                ultimo += 1
+                ReDim Preserve elenco(ultimo)
+                elenco(ultimo) = i
             End If
         Next
 
@@ -1936,9 +1930,9 @@ Module mdStampa
             rel &= "\pard \tx5500 \tqr\tx6900 \tx7200 "
             ' For host index 0 with a sharer at index 2 this prints " 1, 3".
             rel &= "\par \b Vaso per caldaie n. "
-            For i = 0 To a3
-                rel &= " " & CStr(aaa(i) + 1)
-                If i < a3 Then rel &= ","
+            For i = 0 To ultimo
+                rel &= " " & CStr(elenco(i) + 1)
+                If i < ultimo Then rel &= ","
             Next
             rel &= "\b0\par "
 
@@ -1956,8 +1950,8 @@ Module mdStampa
 
             rel &= "Capacit\'e0 utile del vaso previsto \tab \tab " & .vasolt & "\tab L\par "
             '------------caldaie afferenti----------------
-            For i = 0 To a3
-                rel &= "Contenuto di acqua del circuito " & CStr(aaa(i) + 1) & ":\tab Va" & CStr(aaa(i) + 1) & "\tab " & CStr(Caldaia(aaa(i)).h2o) & "\tab litri\par "
+            For i = 0 To ultimo
+                rel &= "Contenuto di acqua del circuito " & CStr(elenco(i) + 1) & ":\tab Va" & CStr(elenco(i) + 1) & "\tab " & CStr(Caldaia(elenco(i)).h2o) & "\tab litri\par "
             Next
 
             ' Only a pre-pressurizzato vessel adds its cold water content, which is the geometric
@@ -1977,14 +1971,14 @@ Module mdStampa
             rel &= "Contenuto di acqua totale :\tab Va\tab " & h2otot & "\tab litri\par "
 
             rel &= "Dislivello vasi circuito / valvola di sicurezza\tab\tab "
-            Dim temp As String = ""
+            Dim tcarico As String = ""
             If .MetroPiu < 0 Then
-                temp = .MetroPiu.ToString("#0.0")
+                tcarico = .MetroPiu.ToString("#0.0")
             Else
-                temp = "+" & .MetroPiu.ToString("#0.0")
+                tcarico = "+" & .MetroPiu.ToString("#0.0")
             End If
-            rel &= temp & "\tab m\par "
-            rel &= "Pressione finale P2: = " & (p2 - 1).ToString("N2") & temp & "/10 + 1 =\tab \tab " & (p2 + .MetroPiu / 10).ToString("N2") & "\tab bar (ass.)\par "
+            rel &= tcarico & "\tab m\par "
+            rel &= "Pressione finale P2: = " & (p2 - 1).ToString("N2") & tcarico & "/10 + 1 =\tab \tab " & (p2 + .MetroPiu / 10).ToString("N2") & "\tab bar (ass.)\par "
 
             ve = espansione * h2otot
             rel &= "Volume espansione Ve: = Va x n/100 \tab Ve\tab " & ve.ToString("N1") & "\tab L\par "
@@ -2008,10 +2002,10 @@ Module mdStampa
             ' Each boiler's pipe is sized from its own power, then the common pipe to the vessel
             ' from the summed power. 50 and 80 kW give 6.6 and 8.3 mm, and 130 kW gives 10.6 mm
             ' before TminD.
-            For i = 0 To a3
-                ptar = TminD((Caldaia(aaa(i)).kWnom / 1.163) ^ 0.5)
-                potenza += Caldaia(aaa(i)).kWnom
-                rel &= "Circuito " & CStr(aaa(i) + 1) & " ( " & Caldaia(aaa(i)).kWnom & " Kw nom. )   \fs24\'d8 \fs20 calcolato=" & (Math.Pow(Caldaia(aaa(i)).kWnom / 1.163, 0.5)).ToString("N1") & " mm    \fs24\'d8 \fs20 effettivo " & ptar.ToString("N1") & " mm\par "
+            For i = 0 To ultimo
+                ptar = TminD((Caldaia(elenco(i)).kWnom / 1.163) ^ 0.5)
+                potenza += Caldaia(elenco(i)).kWnom
+                rel &= "Circuito " & CStr(elenco(i) + 1) & " ( " & Caldaia(elenco(i)).kWnom & " Kw nom. )   \fs24\'d8 \fs20 calcolato=" & (Math.Pow(Caldaia(elenco(i)).kWnom / 1.163, 0.5)).ToString("N1") & " mm    \fs24\'d8 \fs20 effettivo " & ptar.ToString("N1") & " mm\par "
             Next
             ptar = TminD(Math.Pow(potenza / 1.163, 0.5))
             rel &= "Al vaso    ( " & potenza & " Kw nom. )    \fs24\'d8 \fs20 calcolato=" & (Math.Pow(potenza / 1.163, 0.5)).ToString("N1") & " mm    \fs24\'d8 \fs20 effettivo " & ptar.ToString("N1") & " mm\par "
@@ -2046,7 +2040,7 @@ Module mdStampa
                 rel = ""
                 rel &= "\plain\qc\f8\fs14 \par \par \plain\b\f8 DICHIARAZIONI\plain\f8 \par "
                 rel &= "\plain\qc\f8\fs8 \par \par \plain\b\f8 (Come da Raccolta R-2009 R.5.A)\plain\f8 \par "
-                rel &= "\plain\qj\f8\fs20 \par Oggetto: Impianto termico sito in " & frmMain.Impianto_indirizzo.Text.ToString.Replace("°", "\u176\'b0 ") & " - " & frmMain.Impianto_Citta.Text & " - " & frmMain.Impianto_Prov.Text & "\par \par "
+                rel &= "\plain\qj\f8\fs20 \par Oggetto: Impianto termico sito in " & frmMain.Impianto_indirizzo.Text.Replace("°", "\u176\'b0 ") & " - " & frmMain.Impianto_Citta.Text & " - " & frmMain.Impianto_Prov.Text & "\par \par "
                 rel &= "\pard\fi-360\li1068\sl360\slmult1\f0\fs20 a)\f1\fs14\~\~\~\~ \f0\fs20 che lo scarico dei tubi di sicurezza, delle valvole di sicurezza, delle valvole di scarico termico e delle eventuali valvole di intercettazione a tre vie risulta ubicato in modo da non arrecare danni alle persone o alle cose in caso di intervento;\f1\fs24\par "
                 rel &= "\f0\fs20 b)\f1\fs14\~\~\~\~ \f0\fs20 che la distanza di dispositivi di protezione e sicurezza dall'uscita del generatore non \'e8 maggiore dei valori previsti;\f1\fs24\par "
                 rel &= "\f0\fs20 c)\f1\fs14\~\~\~\~ \f0\fs20 che il bruciatore \'e8 azionato da motore monofase;\f1\fs24\par"
