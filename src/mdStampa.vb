@@ -1405,9 +1405,6 @@ Module mdStampa
     ''' </summary>
     Public Sub Relazione()
         Dim h2otot As Integer = 0
-        Dim filetxt As String = ""
-        Dim vastot As Integer = 0
-        Dim vaso As Single = 0.0
         Dim potenza As Single
         Dim nc As Short
 
@@ -1440,13 +1437,6 @@ Module mdStampa
                         '---acqua e vasi----------------
                         potenza += .kWnom
                         h2otot += .h2o
-                        If nc > 0 Then
-                            filetxt &= " + " & .h2o.ToString
-                        Else
-                            filetxt &= h2otot.ToString
-                        End If
-
-                        vastot += .vasolt
                         rel &= "\par \pard\qj\tqr\tx9071 - Caldaia:\tab N. " & Str(nc + 1)
                         rel &= "\par - Costruttore:\tab " & .Costr & "\par - Modello:\tab "
                         rel &= .numf & "\par \pard\qj\tqr\tx8640\tx8782 - "
@@ -1531,15 +1521,11 @@ Module mdStampa
                     Next
                     '-------------vaso chiuso--------
                     rel &= "\pard\qj\tqr\tx8640\tx8782 \par \plain\b\f8\fs20 "
-                    Dim h3, p1, p2, irim As Single
+                    Dim h3 As Single
 
                     ' The precharge in bar comes from heights in metres, and P1 is one bar higher
                     ' as an absolute value. hi 12 and hi3 3 give 1.5 bar and P1 2.5 bar.
                     h3 = (hi + hi3) / 10
-                    p1 = h3 + 1
-                    p2 = pValvSic * (1 + SicSovraPrex / 100) + 1
-                    vaso = 0
-                    irim = 0
                     '-------------acmp-totale--------------------
 
                     rel &= "VASI DI ESPANSIONE CHIUSI \par \plain\f8\fs20"
