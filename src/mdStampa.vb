@@ -543,8 +543,8 @@ Module mdStampa
         If Caldaia(num).termicokgh > 0 Then
             nPdfReal(8, 14.65, Caldaia(num).termicokgh)
             If Caldaia(num).termicobl Then nPdfAggiungi(8, 14, "x") Else nPdfAggiungi(9.1, 14, "x")
-            ' True (reintegro totale) places the dashes on the "totale" line; false places them on
-            ' the "parziale" line.
+            ' The dashes strike out the word that does not apply: True (reintegro parziale) strikes
+            ' "totale", False strikes "parziale".
             If Caldaia(num).termicotipor Then nPdfAggiungi(3.5, 13.24, "----") Else nPdfAggiungi(3.5, 13.64, "----")
             nPdfAggiungi(1.8, 12.8, Caldaia(num).termicosist)
         End If
