@@ -24,10 +24,11 @@ Partial Public Class frmMain
             Else
                 MessageBox.Show("File difettoso", "Errore file", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
-        ElseIf sender Is Me Then
-            ' Cancelling at start, where frmMain_Load passes Me, does not leave the form empty:
-            ' chiuso is set and a new closed plant is started, with its name, as CHIUSO does.
-            ' From the menu the plant is kept.
+        End If
+        If sender Is Me And nomelav = "" Then
+            ' At start, where frmMain_Load passes Me and nomelav is still empty, a cancelled dialog
+            ' or a damaged file does not leave the form empty: chiuso is set and a new closed
+            ' plant is started, with its name, as CHIUSO does. From the menu the plant is kept.
             chiuso = True
             Call NuovoImp()
         End If

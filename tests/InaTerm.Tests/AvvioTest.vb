@@ -31,6 +31,16 @@ Public Class AvvioTest
         Principale.mnuSalva.PerformClick()
         Assert.True(File.Exists(nomelav))
         File.Delete(nomelav)
+
+        ' ESISTENTE e poi un file difettoso: dopo il messaggio, lo stesso impianto chiuso nuovo.
+        Dim rotto As String = Percorso("rotto.idn")
+        File.WriteAllLines(rotto, {"riga uno", "riga due", "riga tre"})
+        Avvia(alDialogo:=ScegliFile(rotto))
+        Assert.Equal({"File INI mancante, verrà ricreato", "frmApCh", "File difettoso"}, Messaggi)
+        Assert.True(chiuso)
+        Principale.mnuSalva.PerformClick()
+        Assert.True(File.Exists(nomelav))
+        File.Delete(nomelav)
     End Sub
 
     <Fact>
